@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TB63 As System.Windows.Forms.TextBox
+    Friend WithEvents TB62 As System.Windows.Forms.TextBox
+    Friend WithEvents TB61 As System.Windows.Forms.TextBox
+    Friend WithEvents TB60 As System.Windows.Forms.TextBox
+    Friend WithEvents TB99 As System.Windows.Forms.TextBox
+    Friend WithEvents TB98 As System.Windows.Forms.TextBox
+    Friend WithEvents TB97 As System.Windows.Forms.TextBox
+    Friend WithEvents TB96 As System.Windows.Forms.TextBox
+    Friend WithEvents TB95 As System.Windows.Forms.TextBox
+    Friend WithEvents TB94 As System.Windows.Forms.TextBox
+    Friend WithEvents TB93 As System.Windows.Forms.TextBox
+    Friend WithEvents TB92 As System.Windows.Forms.TextBox
+    Friend WithEvents TB91 As System.Windows.Forms.TextBox
+    Friend WithEvents TB90 As System.Windows.Forms.TextBox
+    Friend WithEvents TB89 As System.Windows.Forms.TextBox
+    Friend WithEvents TB88 As System.Windows.Forms.TextBox
+    Friend WithEvents TB87 As System.Windows.Forms.TextBox
+    Friend WithEvents TB86 As System.Windows.Forms.TextBox
+    Friend WithEvents TB85 As System.Windows.Forms.TextBox
+    Friend WithEvents TB84 As System.Windows.Forms.TextBox
+    Friend WithEvents TB83 As System.Windows.Forms.TextBox
+    Friend WithEvents TB82 As System.Windows.Forms.TextBox
+    Friend WithEvents TB81 As System.Windows.Forms.TextBox
+    Friend WithEvents TB80 As System.Windows.Forms.TextBox
+    Friend WithEvents BB19 As System.Windows.Forms.TextBox
+    Friend WithEvents BB18 As System.Windows.Forms.TextBox
+    Friend WithEvents BB17 As System.Windows.Forms.TextBox
+    Friend WithEvents BB16 As System.Windows.Forms.TextBox
+    Friend WithEvents BB15 As System.Windows.Forms.TextBox
+    Friend WithEvents BB14 As System.Windows.Forms.TextBox
+    Friend WithEvents BB13 As System.Windows.Forms.TextBox
+    Friend WithEvents BB12 As System.Windows.Forms.TextBox
+    Friend WithEvents BB11 As System.Windows.Forms.TextBox
+    Friend WithEvents BB10 As System.Windows.Forms.TextBox
+    Friend WithEvents BB20 As System.Windows.Forms.TextBox
+    Friend WithEvents BB09 As System.Windows.Forms.TextBox
+    Friend WithEvents BB08 As System.Windows.Forms.TextBox
+    Friend WithEvents BB07 As System.Windows.Forms.TextBox
+    Friend WithEvents BB06 As System.Windows.Forms.TextBox
+    Friend WithEvents BB05 As System.Windows.Forms.TextBox
+    Friend WithEvents BB04 As System.Windows.Forms.TextBox
+    Friend WithEvents BB03 As System.Windows.Forms.TextBox
+    Friend WithEvents BB02 As System.Windows.Forms.TextBox
+    Friend WithEvents BB01 As System.Windows.Forms.TextBox
+    Friend WithEvents BB00 As System.Windows.Forms.TextBox
+    Friend WithEvents CB1 As System.Windows.Forms.ComboBox
+    Friend WithEvents 加算 As System.Windows.Forms.RadioButton
+    Friend WithEvents 減算 As System.Windows.Forms.RadioButton
+    Friend WithEvents 乗算 As System.Windows.Forms.RadioButton
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents CB2 As System.Windows.Forms.ComboBox
+End Class
