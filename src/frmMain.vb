@@ -98,4 +98,46 @@ Partial Public Class frmMain
         End Try
     End Sub
 
+    '========================================================================
+    '名簿の1行
+    Private Structure wrkStr
+        Public ID As Integer
+        Public 姓 As String
+        Public 名 As String
+        Public 読 As String
+    End Structure
+
+    '############ データベース新規作成（名簿テーブルと最初の名簿）
+    ' 読 names the learner's results table, and frmMain_Load needs the first row to have ID 1.
+    Private Function CBOX_REFORM() As wrkStr()
+        Dim cat As New Catalog
+        Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\10by10.mdb")
+        Dim cm As OleDbCommand = cn.CreateCommand
+        Dim wrk(0) As wrkStr
+
+        wrk(0).ID = 1
+        wrk(0).姓 = "山田"
+        wrk(0).名 = "太郎"
+        wrk(0).読 = "やまだたろう"
+
+        cat.Create("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\10by10.mdb")
+        cn.Open()
+        cm.CommandText = "CREATE TABLE 名簿(ID INTEGER CONSTRAINT PrimaryKey PRIMARY KEY, " & _
+        "姓 TEXT(20), 名 TEXT(20), 読 TEXT(40))"
+        cm.ExecuteNonQuery()
+        cm.CommandText = "INSERT INTO 名簿 VALUES (?, ?, ?, ?)"
+        For Each w As wrkStr In wrk
+            cm.Parameters.Clear()
+            cm.Parameters.AddWithValue("ID", w.ID)
+            cm.Parameters.AddWithValue("姓", w.姓)
+            cm.Parameters.AddWithValue("名", w.名)
+            cm.Parameters.AddWithValue("読", w.読)
+            cm.ExecuteNonQuery()
+        Next
+        cn.Close()
+        cm.Dispose()
+        cn.Dispose()
+        Return wrk
+    End Function
+
 End Class
