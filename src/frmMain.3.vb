@@ -131,6 +131,8 @@ Partial Public Class frmMain
                         Case "9"
                             accuracy = BB19.Text
                     End Select
+                    ' No answer is negative, so a cell whose text is not a number matches nothing.
+                    ansCount = -1
                     ansCount = cControl.Text
 
                     ' BB20 must hold exactly the full-width "＋", "－" or "×"; any other text scores

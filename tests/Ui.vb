@@ -11,7 +11,7 @@ Friend Module Ui
     Private Answers As Queue(Of DialogResult)
     Private Steps As Queue(Of Action)
     Private Failure As Exception
-    Private Clock As Stopwatch
+    Private Seen As New HashSet(Of Form)
 
     ' A new empty working folder: the program keeps 10by10.mdb and its licence folder there.
     Friend Sub NewFolder()
@@ -21,7 +21,7 @@ Friend Module Ui
     End Sub
 
     Friend Function Main() As frmMain
-        Return Application.OpenForms.OfType(Of frmMain)().First()
+        Return Application.OpenForms.OfType(Of frmMain)().LastOrDefault()
     End Function
 
     Friend Function Dialog(Of T As Form)() As T
@@ -33,11 +33,11 @@ Friend Module Ui
         Failure = Nothing
         Ui.Answers = New Queue(Of DialogResult)(answers)
         Ui.Steps = New Queue(Of Action)(steps)
-        Clock = Stopwatch.StartNew()
         Dim th As New Thread(AddressOf RunProgram)
         th.SetApartmentState(ApartmentState.STA)
+        th.IsBackground = True
         th.Start()
-        th.Join()
+        If Not th.Join(60000) Then Throw New TimeoutException("the program did not end")
         If Failure IsNot Nothing Then Throw New Exception(Failure.Message & vbLf & Failure.StackTrace, Failure)
         Assert.Empty(Ui.Steps)
     End Sub
@@ -53,10 +53,16 @@ Friend Module Ui
             Failure = ex
         End Try
         t.Stop()
+        ' The program leaves its modal dialogs undisposed; Mono's finalizer cannot dispose them.
+        For Each f As Form In Seen
+            f.Dispose()
+        Next
+        Seen.Clear()
     End Sub
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms
+            Seen.Add(f)
             If f.GetType().Name = "MessageBoxForm" Then
                 Boxes.Add(f.Text & ": " & f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
@@ -66,9 +72,7 @@ Friend Module Ui
                 Exit Sub
             End If
         Next
-        If Clock.Elapsed.TotalSeconds > 60 Then
-            Fail(New TimeoutException("the program did not end"))
-        ElseIf Steps.Count > 0 AndAlso Application.OpenForms.OfType(Of frmMain)().Any() Then
+        If Steps.Count > 0 AndAlso Main() IsNot Nothing AndAlso Main().IsHandleCreated Then
             Dim s As Action = Steps.Dequeue()
             ' Posted, so that a step that opens a modal dialog does not hold up this timer.
             Main().BeginInvoke(New Action(Sub()
@@ -84,6 +88,17 @@ Friend Module Ui
     Private Sub Fail(ByVal ex As Exception)
         If Failure Is Nothing Then Failure = ex
         Application.Exit()
+    End Sub
+
+    ' Changes the program's database straight through SQLite, the values bound to "?" in order.
+    Friend Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
+        Using cn As New SqliteConnection("Data Source=.\10by10.mdb"), cm As New SqliteCommand(sql, cn)
+            For Each v As Object In values
+                cm.Parameters.Add(New SqliteParameter With {.Value = v})
+            Next
+            cn.Open()
+            cm.ExecuteNonQuery()
+        End Using
     End Sub
 
     ' Reads the program's database straight through SQLite: one "a|b|c" line per row.
