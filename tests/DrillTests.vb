@@ -36,9 +36,9 @@ Public Class DrillTests
         Dim zeroRow As Integer, saved As String = ""
         NewFolder()
         Start({}, Sub() Main().CB1.SelectedIndex = 1,
-                  Sub() Main().乗算.PerformClick(),
                   Sub()
                       Dim f As frmMain = Main()
+                      f.乗算.PerformClick()
                       Assert.Equal("×", f.BB20.Text)
                       Assert.Equal("00:00:00", f.TimeD.Text)
                       AnswerAll(f)
