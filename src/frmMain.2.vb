@@ -106,6 +106,7 @@ L1:
                             Case DialogResult.OK
                                 Dim ff As New frmLicense
                                 ff.ShowDialog()
+                                ff.Dispose()
                             Case Else
                                 LicenseKey = -1
                         End Select
@@ -136,6 +137,7 @@ L1:
                                     Case DialogResult.OK
                                         Dim ff As New frmLicense
                                         ff.ShowDialog()
+                                        ff.Dispose()
                                 End Select
                             Case 1
                                 MessageBox.Show("試用期間は、本日で終了します。" & vbCrLf & _

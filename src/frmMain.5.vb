@@ -247,6 +247,7 @@ Partial Public Class frmMain
 
             Dim F As New frmSub
             F.ShowDialog()
+            F.Dispose()
 
             ' Fill adds to rows already present, so both the table and the list are emptied before
             ' reloading. Without this, names would repeat after each edit.
@@ -280,6 +281,7 @@ Partial Public Class frmMain
         ElseIf 登録ToolStripMenuItem.Text = "キー．．．" Then
             Dim F As New frmLicense
             F.ShowDialog()
+            F.Dispose()
             ' LicenseKey is checked only after the dialog closes. Only the exact value 1 unlocks
             ' the roster, and any other value keeps the key caption so the next click shows the
             ' licence dialog again.

@@ -11,7 +11,6 @@ Friend Module Ui
     Private Answers As Queue(Of DialogResult)
     Private Steps As Queue(Of Action)
     Private Failure As Exception
-    Private Seen As New HashSet(Of Form)
 
     ' A new empty working folder: the program keeps 10by10.mdb and its licence folder there.
     Friend Sub NewFolder()
@@ -53,16 +52,10 @@ Friend Module Ui
             Failure = ex
         End Try
         t.Stop()
-        ' The program leaves its modal dialogs undisposed; Mono's finalizer cannot dispose them.
-        For Each f As Form In Seen
-            f.Dispose()
-        Next
-        Seen.Clear()
     End Sub
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms
-            Seen.Add(f)
             If f.GetType().Name = "MessageBoxForm" Then
                 Boxes.Add(f.Text & ": " & f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
