@@ -204,9 +204,11 @@ L1:
 
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Any error in this handler, including in the licence check or the roster loading, deletes
-        ' 10by10.mdb before exiting.
+        ' Any error in this handler, including in the licence check or the roster loading, shows a
+        ' warning and exits. 10by10.mdb is deleted only if this start created it, so saved results
+        ' are kept.
         On Error GoTo errorProc
+        Dim mdbNew As Boolean = Not IO.File.Exists(".\10by10.mdb")
         Dim mdbCnct = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\10by10.mdb")
         Dim mdbCmnd As OleDb.OleDbCommand = mdbCnct.CreateCommand()
         Dim mdbDatr As New System.Data.OleDb.OleDbDataAdapter(mdbCmnd)
@@ -230,9 +232,9 @@ L1:
         If IO.File.Exists(".\10by10.mdb") Then
             mdbCmnd.CommandText = "SELECT * FROM 名簿"
             mdbDatr.Fill(NameTable)
-            ' Rows before the first row with ID 1 are deleted. An empty table, or one with no ID
-            ' 1, makes the index go out of range and lands in errorProc.
-            If NameTable.Rows(i).Item("ID") <> 1 Then
+            ' Rows before the first row with ID 1 are deleted. An empty table lists no learner; a
+            ' table with no ID 1 makes the index go out of range and lands in errorProc.
+            If NameTable.Rows.Count > 0 AndAlso NameTable.Rows(i).Item("ID") <> 1 Then
                 Do While NameTable.Rows(i).Item("ID") <> 1
                     mdbCmnd.CommandText = "DELETE FROM 名簿 WHERE ID = ?"
                     mdbCmnd.Parameters.Clear()
@@ -291,7 +293,7 @@ L1:
         Next
         Exit Sub
 errorProc:
-        If IO.File.Exists(".\10by10.mdb") Then
+        If mdbNew AndAlso IO.File.Exists(".\10by10.mdb") Then
             IO.File.Delete(".\10by10.mdb")
         End If
         MessageBox.Show("ソフトウェアの起動に失敗しました", "警告")

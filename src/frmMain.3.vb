@@ -41,7 +41,8 @@ Partial Public Class frmMain
         Button4.Enabled = False
         AcceptButton = Button2      '20100409 スタートボタンをデフォルトに指定
 
-        ' Stopwatch.Start resumes from the elapsed time already held rather than from zero.
+        ' Reset first, so that the cleared grid is timed from zero.
+        stopWatch.Reset()
         If Not stopWatch.IsRunning Then
             'ストップウォッチスタート
             stopWatch.Start()
@@ -225,6 +226,7 @@ Partial Public Class frmMain
 c:      If Err.Number = 13 Then
             Resume Next
         End If
+        cn.Dispose()
         MessageBox.Show(Err.Description, "通知")
 
     End Sub

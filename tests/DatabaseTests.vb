@@ -20,8 +20,8 @@ Public Class DatabaseTests
                   End Sub)
     End Sub
 
-    ' frmMain_Load drops roster rows before the one with ID 1, and a roster without it fails the
-    ' start and removes the database, so that the next start makes it anew.
+    ' frmMain_Load drops roster rows before the one with ID 1. An empty roster starts with no
+    ' learner; a roster without ID 1 fails the start, and the database is kept either way.
     <Fact>
     Public Sub StartDropsRowsBeforeIdOneAndFailsWithoutIt()
         NewFolder()
@@ -34,8 +34,14 @@ Public Class DatabaseTests
         Assert.Equal({"1|山田|太郎|やまだたろう"}, Rows("SELECT * FROM 名簿"))
 
         Exec("DELETE FROM 名簿")
+        Start({}, Sub()
+                      Assert.Equal({""}, Main().CB1.Items.Cast(Of String)())
+                      Main().Close()
+                  End Sub)
+        Assert.Empty(Boxes)
+        Exec("INSERT INTO 名簿 VALUES (?, ?, ?, ?)", 2, "佐藤", "花子", "さとうはなこ")
         Start({})
         Assert.Equal({"警告: ソフトウェアの起動に失敗しました"}, Boxes)
-        Assert.False(IO.File.Exists(".\10by10.mdb"))
+        Assert.True(IO.File.Exists(".\10by10.mdb"))
     End Sub
 End Class

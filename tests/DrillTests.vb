@@ -96,6 +96,7 @@ Public Class DrillTests
                   Sub()
                       Dim f As frmMain = Main()
                       f.TB00.Text = "5"
+                      Threading.Thread.Sleep(1000)
                       f.Button2.PerformClick()
                       Assert.False(f.TB00.Enabled)
                       Assert.True(f.Button1.Enabled And f.Button4.Enabled And f.ファイルFToolStripMenuItem.Enabled)
@@ -106,6 +107,8 @@ Public Class DrillTests
                       f.Button3.PerformClick()
                       Assert.Equal("", f.TB00.Text)
                       Assert.Equal(0, f.ProgressBar1.Value)
+                      ' やり直し times the cleared grid from zero.
+                      Assert.Equal("00:00:00", f.TimeD.Text)
                       f.Close()
                   End Sub)
     End Sub
