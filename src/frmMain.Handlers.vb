@@ -58,10 +58,10 @@ Partial Public Class frmMain
     Handles Button4.Click
         Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\" & "10by10.mdb")
         Dim cm As OleDbCommand = cn.CreateCommand
-        Dim accuracy As Integer = 0
-        Dim rslt As Integer = 0
-        Dim ansCount As Integer = 0
-        Dim inputCount As Integer = 0
+        Dim rightOperand As Integer = 0
+        Dim leftOperand As Integer = 0
+        Dim answer As Integer = 0
+        Dim score As Integer = 0
         Dim resultOp As String = ""
 
         ' A type mismatch (error 13), such as cell text that is not a number, resumes at the
@@ -89,75 +89,74 @@ Partial Public Class frmMain
                     ' equals its text.
                     Select Case Mid(cControl.Name, 4, 1)
                         Case "0"
-                            rslt = BB00.Text
+                            leftOperand = BB00.Text
                         Case "1"
-                            rslt = BB01.Text
+                            leftOperand = BB01.Text
                         Case "2"
-                            rslt = BB02.Text
+                            leftOperand = BB02.Text
                         Case "3"
-                            rslt = BB03.Text
+                            leftOperand = BB03.Text
                         Case "4"
-                            rslt = BB04.Text
+                            leftOperand = BB04.Text
                         Case "5"
-                            rslt = BB05.Text
+                            leftOperand = BB05.Text
                         Case "6"
-                            rslt = BB06.Text
+                            leftOperand = BB06.Text
                         Case "7"
-                            rslt = BB07.Text
+                            leftOperand = BB07.Text
                         Case "8"
-                            rslt = BB08.Text
+                            leftOperand = BB08.Text
                         Case "9"
-                            rslt = BB09.Text
+                            leftOperand = BB09.Text
                     End Select
 
                     Select Case Mid(cControl.Name, 3, 1)
                         Case "0"
-                            accuracy = BB10.Text
+                            rightOperand = BB10.Text
                         Case "1"
-                            accuracy = BB11.Text
+                            rightOperand = BB11.Text
                         Case "2"
-                            accuracy = BB12.Text
+                            rightOperand = BB12.Text
                         Case "3"
-                            accuracy = BB13.Text
+                            rightOperand = BB13.Text
                         Case "4"
-                            accuracy = BB14.Text
+                            rightOperand = BB14.Text
                         Case "5"
-                            accuracy = BB15.Text
+                            rightOperand = BB15.Text
                         Case "6"
-                            accuracy = BB16.Text
+                            rightOperand = BB16.Text
                         Case "7"
-                            accuracy = BB17.Text
+                            rightOperand = BB17.Text
                         Case "8"
-                            accuracy = BB18.Text
+                            rightOperand = BB18.Text
                         Case "9"
-                            accuracy = BB19.Text
+                            rightOperand = BB19.Text
                     End Select
                     ' No answer is negative, so a cell whose text is not a number matches nothing.
-                    ansCount = -1
-                    ansCount = cControl.Text
+                    answer = -1
+                    answer = cControl.Text
 
                     ' BB20 must hold exactly the full-width "＋", "－" or "×"; any other text scores
                     ' no cell.
                     Select Case BB20.Text
                         Case "＋"
-                            If rslt + accuracy = ansCount Then
+                            If leftOperand + rightOperand = answer Then
                                 cControl.Text = "○"
                                 cControl.ForeColor = Color.Red
-                                ' inputCount counts correct cells and becomes the score; Format
-                                ' "000" writes 7 as "007".
-                                inputCount = inputCount + 1
+                                ' score counts correct cells; Format "000" writes 7 as "007".
+                                score = score + 1
                             End If
                         Case "－"
-                            If rslt - accuracy = ansCount Then
+                            If leftOperand - rightOperand = answer Then
                                 cControl.Text = "○"
                                 cControl.ForeColor = Color.Red
-                                inputCount = inputCount + 1
+                                score = score + 1
                             End If
                         Case "×"
-                            If rslt * accuracy = ansCount Then
+                            If leftOperand * rightOperand = answer Then
                                 cControl.Text = "○"
                                 cControl.ForeColor = Color.Red
-                                inputCount = inputCount + 1
+                                score = score + 1
                             End If
                     End Select
                 End If
@@ -176,7 +175,7 @@ Partial Public Class frmMain
         ' Mid(Date.Now, 3, 8) depends on the current culture's date string; with a yyyy/MM/dd
         ' format it keeps yy/MM/dd. Mid(TimeD.Text, 4, 5) keeps mm:ss, so "00:03:25" becomes
         ' "03:25" and the hours are dropped. Both fit the TEXT(8) and TEXT(5) columns.
-        LB1.Items.Insert(0, resultOp & " " & Mid(Date.Now, 3, 8) & " " & Mid(TimeD.Text, 4, 5) & " " & Format(inputCount, "000"))
+        LB1.Items.Insert(0, resultOp & " " & Mid(Date.Now, 3, 8) & " " & Mid(TimeD.Text, 4, 5) & " " & Format(score, "000"))
 
         ' Combo index 0 is not a learner, so learners sit one row lower in NameTable. The 読 column
         ' gives the learner's table name, which is joined into the text because a table name
@@ -188,7 +187,7 @@ Partial Public Class frmMain
         cm.Parameters.AddWithValue("?", BB20.Text)
         cm.Parameters.AddWithValue("?", Mid(Date.Now, 3, 8))
         cm.Parameters.AddWithValue("?", Mid(TimeD.Text, 4, 5))
-        cm.Parameters.AddWithValue("?", Format(inputCount, "000"))
+        cm.Parameters.AddWithValue("?", Format(score, "000"))
         cn.Open()
         cm.ExecuteNonQuery()
         cn.Close()
@@ -203,7 +202,7 @@ Partial Public Class frmMain
         NewRow.Item("演算") = BB20.Text
         NewRow.Item("日付") = Mid(Date.Now, 3, 8)
         NewRow.Item("時間") = Mid(TimeD.Text, 4, 5)
-        NewRow.Item("点数") = Format(inputCount, "000")
+        NewRow.Item("点数") = Format(score, "000")
         RsltTable.Rows.Add(NewRow)
 
         加算.Checked = False
@@ -269,8 +268,6 @@ c:      If Err.Number = 13 Then
             TB70.KeyDown, TB71.KeyDown, TB72.KeyDown, TB73.KeyDown, TB74.KeyDown, TB75.KeyDown, TB76.KeyDown, TB77.KeyDown, TB78.KeyDown, TB79.KeyDown, _
             TB80.KeyDown, TB81.KeyDown, TB82.KeyDown, TB83.KeyDown, TB84.KeyDown, TB85.KeyDown, TB86.KeyDown, TB87.KeyDown, TB88.KeyDown, TB89.KeyDown, _
             TB90.KeyDown, TB91.KeyDown, TB92.KeyDown, TB93.KeyDown, TB94.KeyDown, TB95.KeyDown, TB96.KeyDown, TB97.KeyDown, TB98.KeyDown, TB99.KeyDown
-        Dim rowCount As Integer = 0
-
         Select Case e.KeyCode
             Case Keys.Up
                 KeysUp(sender)
@@ -333,10 +330,7 @@ c:      If Err.Number = 13 Then
             Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\" & "10by10.mdb")
             Dim cm As OleDbCommand = cn.CreateCommand
             Dim da As New OleDbDataAdapter(cm)
-            Dim i As Integer = 0
-            Dim rCount As Integer = 0
-            Dim breck As Boolean = False
-            Dim clmName As String = ""
+            Dim tableExists As Boolean = False
 
             If 履歴.Enabled Then
                 履歴.Checked = False
@@ -354,19 +348,18 @@ c:      If Err.Number = 13 Then
                 cn.Close()
 
                 For Each row As DataRow In dt.Rows
-                    ' breck is set when the learner already has a table.
-                    If row(2) = NameTable.Rows(CB1.SelectedIndex - 1).Item("読") Then breck = True
+                    If row(2) = NameTable.Rows(CB1.SelectedIndex - 1).Item("読") Then tableExists = True
                 Next
 
                 LB1.Items.Clear()
                 RsltTable.Clear()
 
-                If breck Then
+                If tableExists Then
                     cm.CommandText = "SELECT * FROM " & NameTable.Rows(CB1.SelectedIndex - 1).Item("読")
                     ' Fill opens and closes the connection itself when it is closed.
                     da.Fill(RsltTable)
 
-                ElseIf breck = False Then
+                ElseIf tableExists = False Then
                     '演算子、日付、時間、点数を構成要素としてテーブルを作る
                     'AUTOINCREMENT PRIMARY KEY
                     cm.CommandText = "CREATE TABLE " & NameTable.Rows(CB1.SelectedIndex - 1).Item("読") & _
@@ -433,8 +426,8 @@ c:      If Err.Number = 13 Then
         ' Switching options raises CheckedChanged on both buttons; only the newly checked one
         ' rebuilds the list.
         If sender.Checked Then
-            Dim rowCount As Integer = 0
-            Dim rslt As Integer = 0
+            Dim rowIndex As Integer = 0
+            Dim latestIndex As Integer = 0
             Dim op As String = ""
 
             Dim DV As DataView
@@ -451,21 +444,21 @@ c:      If Err.Number = 13 Then
             LB1.Items.Clear()
 
             If DV.Count > 0 Then
-                While rowCount < DV.Count
-                    If DV(rowCount).Item("演算") = "×" Then
+                While rowIndex < DV.Count
+                    If DV(rowIndex).Item("演算") = "×" Then
                         op = "＊"
                     Else
-                        op = DV(rowCount).Item("演算")
+                        op = DV(rowIndex).Item("演算")
                     End If
-                    LB1.Items.Add(op & " " & DV(rowCount).Item("日付") & " " & DV(rowCount).Item("時間") & " " & DV(rowCount).Item("点数"))
+                    LB1.Items.Add(op & " " & DV(rowIndex).Item("日付") & " " & DV(rowIndex).Item("時間") & " " & DV(rowIndex).Item("点数"))
 
                     ' Highlights the row whose ID equals the row count, which is the latest run
                     ' while IDs run from 1 to n without gaps. With no match the first item is
                     ' selected.
-                    If DV.Count = DV(rowCount).Item("ID") Then rslt = rowCount
-                    rowCount = rowCount + 1
+                    If DV.Count = DV(rowIndex).Item("ID") Then latestIndex = rowIndex
+                    rowIndex = rowIndex + 1
                 End While
-                LB1.SelectedIndex = rslt
+                LB1.SelectedIndex = latestIndex
             End If
 
         End If
