@@ -56,7 +56,7 @@ Partial Public Class frmMain
     '20100216 結果の報告・知らせ 結果の保存 を コピってきた
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles Button4.Click
-        Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\" & "10by10.mdb")
+        Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\10by10.mdb")
         Dim cm As OleDbCommand = cn.CreateCommand
         Dim rightOperand As Integer = 0
         Dim leftOperand As Integer = 0
@@ -327,7 +327,7 @@ c:      If Err.Number = 13 Then
             RsltTable.Clear()
         Else
 
-            Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\" & "10by10.mdb")
+            Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\10by10.mdb")
             Dim cm As OleDbCommand = cn.CreateCommand
             Dim da As New OleDbDataAdapter(cm)
             Dim tableExists As Boolean = False
