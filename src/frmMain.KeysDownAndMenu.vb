@@ -3,9 +3,6 @@ Imports System.Management
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-#Region " Windows フォーム デザイナで生成されたコード "
-
-#End Region
 
 #Region "キー入力"
     ''' <summary>

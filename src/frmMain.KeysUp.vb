@@ -1,10 +1,6 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
     ''' <summary>
     ''' Moves focus one cell up from the sender in the 10 by 10 grid. In rows 1 to 9 the row digit
     ''' drops by one and the column is kept, so TB37 goes to TB27. Row 0 wraps to row 9 one column

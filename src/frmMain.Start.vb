@@ -489,7 +489,4 @@ errorProc:
         End If
     End Sub
 
-#Region "フォーム部品（デザイナ）"
-#End Region
-
 End Class
