@@ -219,7 +219,6 @@ Partial Public Class frmMain
             履歴.Checked = True
         End If
 
-        ' Keeps normal completion from falling into the error handler.
         Exit Sub
 
 c:      If Err.Number = 13 Then
@@ -337,8 +336,6 @@ c:      If Err.Number = 13 Then
                 ランク.Checked = False
             End If
 
-            ' The relative path resolves against the current working directory, not the program's
-            ' folder.
             If System.IO.File.Exists(".\10by10.mdb") Then
                 cn.Open()
                 ' The restriction array is catalog, schema, table name and table type; "Table"
@@ -356,7 +353,6 @@ c:      If Err.Number = 13 Then
 
                 If tableExists Then
                     cm.CommandText = "SELECT * FROM " & NameTable.Rows(CB1.SelectedIndex - 1).Item("読")
-                    ' Fill opens and closes the connection itself when it is closed.
                     da.Fill(RsltTable)
 
                 ElseIf tableExists = False Then

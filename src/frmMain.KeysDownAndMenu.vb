@@ -12,8 +12,6 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub KeysDown(ByVal sender)
 
-        ' sender is untyped, so .Name is resolved at run time. A sender without a Name member
-        ' throws instead of failing to compile.
         Select Case sender.Name
             Case "TB00"
                 TB10.Focus()
@@ -231,15 +229,11 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub 登録ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 登録ToolStripMenuItem.Click
 
-        ' The Jet 4.0 provider is only available to 32-bit processes. The .\ path resolves against
-        ' the current working directory, not necessarily the program folder.
         Dim DB01 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\10by10.mdb")
         Dim Cmd As OleDb.OleDbCommand = DB01.CreateCommand
         Dim Ada As New OleDb.OleDbDataAdapter(Cmd)
         Dim Ind As Integer = 0
 
-        ' The match is exact, including the full-width dots. Changing the caption text in the
-        ' designer disables this branch.
         If 登録ToolStripMenuItem.Text = "名簿．．．" Then
 
             Dim F As New frmSub
@@ -252,8 +246,6 @@ Partial Public Class frmMain
             CB1.Items.Clear()
 
             Cmd.CommandText = "SELECT * FROM 名簿"
-            ' Fill opens and closes the connection itself when the connection is closed. That is
-            ' why there is no explicit Open here.
             Ada.Fill(NameTable)
 
             While Ind < NameTable.Rows.Count
@@ -289,7 +281,6 @@ Partial Public Class frmMain
 
     End Sub
     Private Sub 終了XToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 終了XToolStripMenuItem.Click
-        ' Application.Exit closes every open form of the program, not only this one.
         Application.Exit()
     End Sub
 #End Region

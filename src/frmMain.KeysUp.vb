@@ -9,8 +9,6 @@ Partial Public Class frmMain
     ''' so from TB05 the next steps are TB94, TB84 and so on.
     ''' </summary>
     Private Sub KeysUp(ByVal sender As Object)
-        ' Reading Name from an Object is late bound, so this needs Option Strict Off. A sender
-        ' with no Name member throws MissingMemberException at run time.
         Dim MeName = sender.Name
 
         ' Matching is on the Name string, not on the field, so each box's Name must stay equal to
@@ -41,9 +39,7 @@ Partial Public Class frmMain
         ElseIf MeName = "TB09" Then
             TB98.Focus()
         ElseIf MeName = "TB10" Then
-            ' Rows 1 to 9: same column, row digit minus one. Focus returns False and leaves focus
-            ' unchanged if the target cannot take focus, for example when it is disabled or
-            ' hidden. Nothing here reads that result.
+            ' Rows 1 to 9: same column, row digit minus one.
             TB00.Focus()
         ElseIf MeName = "TB11" Then
             TB01.Focus()

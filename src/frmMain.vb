@@ -16,10 +16,6 @@ Partial Public Class frmMain
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button
-    ''' <summary>
-    ''' A Windows Forms timer raises Tick on the UI thread, so its handler may touch controls
-    ''' directly. Work that keeps the UI thread busy delays the ticks.
-    ''' </summary>
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents TimeD As System.Windows.Forms.Label
     Friend WithEvents LB1 As System.Windows.Forms.ListBox
@@ -38,28 +34,14 @@ Partial Public Class frmMain
     Friend WithEvents 登録ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 終了XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
-    ''' <summary>
-    ''' Holds Nothing until an instance is assigned, and any member call before then throws
-    ''' NullReferenceException.
-    ''' </summary>
     Private stopWatch As Stopwatch
     '========================================================================
     'ユーザー設定テーブル
     Dim NameTable As New DataTable
-    ''' <summary>
-    ''' Created together with the form, with no columns and no rows.
-    ''' </summary>
     Dim RsltTable As New DataTable
-    ''' <summary>
-    ''' The array is Nothing until it is sized, so reading its length or elements before then
-    ''' throws.
-    ''' </summary>
     Dim dTab() As wrkStr
     '========================================================================
     Dim sysInfo As systemStruct    ' パソコン依存システム情報
-    ''' <summary>
-    ''' Public, and Nothing until assigned.
-    ''' </summary>
     Public InfoSelfFile As FileVersionInfo
     ''' <summary>
     ''' SByte holds only -128 to 127. With VB's default overflow checking, arithmetic that leaves
@@ -72,10 +54,6 @@ Partial Public Class frmMain
     ''' </summary>
     Dim License As String = ""
 
-    ''' <summary>
-    ''' InitializeComponent creates every control declared above. Until it returns they are all
-    ''' Nothing, so any setup that touches them must come after the call.
-    ''' </summary>
     Public Sub New()
         ' この呼び出しはデザイナで必要です。
         InitializeComponent()
@@ -85,12 +63,8 @@ Partial Public Class frmMain
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Finally makes the base Form run its own disposal even if disposing a component throws.
         Try
-            ' disposing is False on the finalizer path, where other managed objects may already be
-            ' finalized and must not be touched.
             If disposing AndAlso components IsNot Nothing Then
-                ' The Nothing check covers a form whose component container was never created.
                 components.Dispose()
             End If
         Finally
